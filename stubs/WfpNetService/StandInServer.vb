@@ -123,8 +123,9 @@ Public Module StandInServer
         Dim received As DataSet = Nothing
         Dim scalars As New List(Of KeyValuePair(Of String, Object))
         For Each part As String In parts.Skip(1)
-            Dim name As String = part.Split(":"c)(0)
-            Dim kind As String = If(part.Contains(":"), part.Split(":"c)(1), "String")
+            Dim pieces() As String = (part & ":String").Split(":"c)
+            Dim name As String = pieces(0)
+            Dim kind As String = pieces(1)
             Dim element As XmlElement = wrapper.Item(name, ServiceNamespace)
             If kind = "DataSet" Then
                 If element IsNot Nothing Then received = CType(DataSetSerializer(name).Deserialize(New XmlNodeReader(element)), DataSet)
