@@ -80,7 +80,7 @@ Public Module StandInServer
         Try
             Dim request As New XmlDocument()
             request.Load(context.Request.InputStream)
-            Dim body As XmlElement = CType(request.DocumentElement.Item("Body", SoapNamespace), XmlElement)
+            Dim body As XmlElement = request.DocumentElement.Item("Body", SoapNamespace)
             Dim wrapper As XmlElement = body.ChildNodes.OfType(Of XmlElement)().First()
             If wrapper.NamespaceURI <> ServiceNamespace OrElse Not Operations.ContainsKey(wrapper.LocalName) Then
                 Throw New InvalidOperationException("Unknown operation: " & wrapper.LocalName)
